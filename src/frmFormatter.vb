@@ -1,0 +1,66 @@
+Public Class frmFormatter
+    ''' <summary>
+    ''' Distances from the form's bottom and right edges, measured once in Load. If the form is 540
+    ''' high and btnOK.Top is 477, the pad is 63, so at 640 the button moves to 577.
+    ''' </summary>
+    Dim PadButtonTop As Integer
+    Dim PadButtonLeft As Integer
+    Dim PadTextHeight As Integer
+    Dim PadTextWidth As Integer
+
+    Private Sub btnFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFormat.Click
+        txtSQLText.Text = TraceParser.FormatSQL(txtSQLText.Text, TraceParser.FormatOutputType.File)
+    End Sub
+
+    Private Sub frmFormatter_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' KeyPreview lets Escape reach the form even while the text box has focus.
+        If e.KeyValue = Keys.Escape Then
+            Me.Dispose()
+        End If
+    End Sub
+
+    Private Sub frmFormatter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim sCheckClipboard As String
+        Dim sCheckClipboard2 As String
+
+        txtSQLText.Text = ""
+
+        PadButtonTop = Me.Height - btnOK.Top
+        PadButtonLeft = Me.Width - btnOK.Left
+        PadTextHeight = Me.Height - txtSQLText.Height
+        PadTextWidth = Me.Width - txtSQLText.Width
+
+        sCheckClipboard = My.Computer.Clipboard.GetText
+        sCheckClipboard2 = sCheckClipboard.ToUpper
+        ' The match ignores case but needs a trailing space, so leading blanks or a newline after
+        ' the keyword skip auto-format. The original casing is kept.
+        If sCheckClipboard2.StartsWith("SELECT ") Or sCheckClipboard2.StartsWith("UPDATE ") _
+        Or sCheckClipboard2.StartsWith("DELETE ") Or sCheckClipboard2.StartsWith("INSERT ") Then
+            txtSQLText.Text = sCheckClipboard
+            btnFormat_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub btnPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPaste.Click
+        txtSQLText.Text = My.Computer.Clipboard.GetText
+    End Sub
+
+    Private Sub frmFormatter_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+        ' Resize fires while InitializeComponent sets the size, before Load has measured anything,
+        ' so a zero pad means skip.
+        If PadButtonTop > 0 Then
+            btnOK.Top = Me.Height - PadButtonTop
+            btnOK.Left = Me.Width - PadButtonLeft
+            txtSQLText.Height = Me.Height - PadTextHeight
+            txtSQLText.Width = Me.Width - PadTextWidth
+        End If
+     End Sub
+
+    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
+        txtSQLText.Text = ""
+    End Sub
+
+    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
+        My.Computer.Clipboard.SetText(txtSQLText.Text)
+    End Sub
+End Class
