@@ -1,0 +1,3 @@
+Friend Class frmReportOptions
+    Inherits System.Windows.Forms.Form
+End Class
