@@ -87,6 +87,8 @@ Public Class LoadFileTypeTraceSQL
 
                 If bIsBind Then
                     strCurrentSQL = GetSQLForThisCursor(strLine)
+                    ' The statement's own line sets where its SQL text starts.
+                    LineHasSTMT(strCurrentSQL)
                     strBindValue = strLine
                 Else
                     ' The full line is stored against its cursor so that later bind lines for that

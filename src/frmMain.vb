@@ -68,7 +68,7 @@ Public Class frmMain
                 FileClose(iFile)
 
                 ' Update based on file
-                CurrentFile.LoadTraceFile(TraceFile.LoadAction.Reset)
+                CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadNew)
 
 
             Case 1  ' Reset registry settings, but don't delete the file
@@ -143,7 +143,7 @@ bummer:
         ' Settings are saved below even when the dialog is cancelled.
         If frmDialogForm.bGotFile Then
             AllSettings.strTraceFilename = frmDialogForm.FileName
-            CurrentFile.LoadTraceFile(TraceFile.LoadAction.PromptFilename)
+            CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadNew)
         End If
 
         Settings.SaveSettings()
@@ -156,7 +156,7 @@ bummer:
     End Sub
 
     Private Sub cmdLoadTrace_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLoadTrace.Click
-        CurrentFile.LoadTraceFile(TraceFile.LoadAction.RELOADFILE)
+        CurrentFile.LoadTraceFile(TraceFile.LoadAction.Refresh)
 
     End Sub
 
@@ -320,7 +320,7 @@ bummer:
 
                 ' Set last used path - Also formats the SQL text in the grid
                 strEnvTempDir = AllSettings.strTraceFilename
-                CurrentFile.LoadTraceFile(TraceFile.LoadAction.PromptFilename)
+                CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadNew)
 
             End If
 
@@ -415,25 +415,25 @@ bummer:
         ' passed on.
         AllSettings.strTraceFilename = RecentFiles(0).strFileName
         AllSettings.lLastSavePos = RecentFiles(0).lLastSavePos
-        CurrentFile.LoadTraceFile(TraceFile.LoadAction.Changed, 1)
+        CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadRecent, 1)
     End Sub
 
     Public Sub mnuLast2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuLast2.Click
         AllSettings.strTraceFilename = RecentFiles(1).strFileName
         AllSettings.lLastSavePos = RecentFiles(1).lLastSavePos
-        CurrentFile.LoadTraceFile(TraceFile.LoadAction.Changed, 2)
+        CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadRecent, 2)
     End Sub
 
     Public Sub mnuLast3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuLast3.Click
         AllSettings.strTraceFilename = RecentFiles(2).strFileName
         AllSettings.lLastSavePos = RecentFiles(2).lLastSavePos
-        CurrentFile.LoadTraceFile(TraceFile.LoadAction.Changed, 3)
+        CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadRecent, 3)
     End Sub
 
     Public Sub mnuLast4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuLast4.Click
         AllSettings.strTraceFilename = RecentFiles(3).strFileName
         AllSettings.lLastSavePos = RecentFiles(3).lLastSavePos
-        CurrentFile.LoadTraceFile(TraceFile.LoadAction.Changed, 4)
+        CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadRecent, 4)
     End Sub
 
 
@@ -1072,7 +1072,7 @@ traperror:
         AllSettings.strTraceFilename = Favorites(Index).strLocation
         AllSettings.lLastSavePos = Favorites(Index).lLastSavePos
 
-        CurrentFile.LoadTraceFile(TraceFile.LoadAction.Changed, 1)
+        CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadRecent, 1)
 
     End Sub
 

@@ -43,11 +43,11 @@ Friend Class frmSplash
 		prgWaitBar.Value = vMaxWait
 		prgWaitBar.Minimum = 0
 		prgWaitBar.Refresh()
-		vTime = Timer
+		vTime = DateAndTime.Timer
 		dbWaitTime = vTime + vMaxWait
 		' Ends early once TraceLicense.bRegistered turns true, checked on every pass.
-		Do While Timer < dbWaitTime And Not TraceLicense.bRegistered
-			iIncrement = System.Math.Round(dbWaitTime - Timer)
+		Do While DateAndTime.Timer < dbWaitTime And Not TraceLicense.bRegistered
+			iIncrement = System.Math.Round(dbWaitTime - DateAndTime.Timer)
 			sBtnText = "Please wait... " & iIncrement
 			' Updates only when the rounded seconds change, avoiding a redraw on every pass.
 			If cmdUse.Text <> sBtnText Then

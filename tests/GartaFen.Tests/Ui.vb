@@ -70,6 +70,7 @@ Public Module Ui
         GartaFen.My.MySettings.Default.AdvancedView = False
         Main.MainElements_DefineDisplay()
         Main.ViewAdvancedBasic(False)
+        GetType(frmMain).GetField("bFormLoaded", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, True)
     End Sub
 
     ''' <summary>
