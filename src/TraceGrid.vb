@@ -31,7 +31,12 @@ Public Class TraceGrid
         End Get
         Set(ByVal iRow As Integer)
             If iRow >= 0 And iRow < grdTraceGrid.RowCount Then
-                grdTraceGrid.CurrentCell = grdTraceGrid(grdTraceGrid.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index, iRow)
+                For Each c As DataGridViewColumn In grdTraceGrid.Columns
+                    If c.Visible Then
+                        grdTraceGrid.CurrentCell = grdTraceGrid(c.Index, iRow)
+                        Exit For
+                    End If
+                Next
                 grdTraceGrid.Rows(iRow).Selected = True
             End If
         End Set

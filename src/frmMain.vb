@@ -1169,6 +1169,8 @@ traperror:
         ColumnChooser.ShowImageMargin = 0
         If IsNothing(clickedCell) Then
             clickedCell = dgTraceGrid.FirstDisplayedCell
+            ' Mono leaves FirstDisplayedCell Nothing until it is set.
+            If IsNothing(clickedCell) Then clickedCell = dgTraceGrid.CurrentCell
         End If
         ' Cell 5 of the row is taken as the table name, without its trailing "+". This needs a
         ' right-clicked cell or at least one displayed cell.
