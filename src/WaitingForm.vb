@@ -72,6 +72,8 @@ Public Class WaitingForm
         BytesRead = BytesRead + iBytes + 1
         Dim iPercent As Integer
         iPercent = CInt((BytesRead / TotalBytes) * 100)
+        ' Lines ending in a bare line feed, or a part that starts inside a line, can count past the total.
+        If iPercent > 100 Then iPercent = 100
 
         'Update progress bar only if percent has changed
         If iPercent > prgTraceBar.Value + 2 Then

@@ -43,6 +43,7 @@ Public Module Ui
                              Started = True
                              Start()
                          End If
+                         Fresh()
                          body()
                      Catch ex As Exception
                          failure = ExceptionDispatchInfo.Capture(ex)
@@ -64,13 +65,39 @@ Public Module Ui
         Main.StatusBar = New TraceStatus(Main.ssStatusBar)
         TraceLicense = New License()
         Answer(Of frmDisclaimer)(Sub(f) f.Command1.PerformClick(), Sub() Settings = New TraceSettings())
-        ' Every run starts from the default settings, as after /reset.
+        Main.MainElements_DefineDisplay()
+        Main.ViewAdvancedBasic(False)
+    End Sub
+
+    ''' <summary>
+    ''' Every test starts from the default settings, as after /reset, with no filter on.
+    ''' </summary>
+    Private Sub Fresh()
         Settings.CreateDefaults()
         Settings.GetSettings()
         GartaFen.My.MySettings.Default.AdvancedView = False
+        GartaFen.My.MySettings.Default.DurationBelow = True
+        Main.HiddenTables = Nothing
+        Main.chkUseFilter.Checked = False
+        Main.chkRegEx.Checked = False
+        Main.chkUpdatedRows.Checked = False
+        AllSettings.Filtered = False
+        ' As in frmMain_Load, the saved settings go on the form before it counts as loaded.
+        Dim loaded As FieldInfo = GetType(frmMain).GetField("bFormLoaded", BindingFlags.NonPublic Or BindingFlags.Instance)
+        loaded.SetValue(Main, False)
         Main.MainElements_DefineDisplay()
-        Main.ViewAdvancedBasic(False)
-        GetType(frmMain).GetField("bFormLoaded", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, True)
+        loaded.SetValue(Main, True)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a control as the user does; the main window is never shown in tests.
+    ''' </summary>
+    Public Sub Press(ctl As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+
+    Public Sub Key(ctl As Control, keyData As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(keyData)})
     End Sub
 
     ''' <summary>
@@ -129,7 +156,7 @@ Public Module Ui
     ''' Opens a trace as File > Open does after the file dialog, taking OK in the load options.
     ''' </summary>
     Public Sub OpenTrace(name As String, Optional action As TraceFile.LoadAction = TraceFile.LoadAction.LoadNew)
-        AllSettings.strTraceFilename = DataFile(name)
+        AllSettings.strTraceFilename = If(IO.Path.IsPathRooted(name), name, DataFile(name))
         Answer(Of frmLoadOptions)(Sub(f) f.cmdOK.PerformClick(), Sub() CurrentFile.LoadTraceFile(action))
     End Sub
 
