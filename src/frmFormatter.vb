@@ -13,9 +13,10 @@ Public Class frmFormatter
     End Sub
 
     Private Sub frmFormatter_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview lets Escape reach the form even while the text box has focus.
+        ' KeyPreview lets Escape reach the form even while the text box has focus. Close ends
+        ' ShowDialog; under Mono a Dispose here leaves the main window disabled.
         If e.KeyValue = Keys.Escape Then
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
 

@@ -160,6 +160,21 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Public Sub HeaderMenuHidesAndShowsColumns()
+        Run(Sub()
+                OpenTrace("online.tracesql")
+                Dim grid As DataGridView = Main.dgTraceGrid
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New MouseEventArgs(MouseButtons.Right, 1, grid.RowHeadersWidth + 5, 5, 0)})
+                Assert.True(Main.ColumnChooser.Items.Cast(Of ToolStripMenuItem).All(Function(i) i.Name.StartsWith("HIDEC-")))
+                Assert.False(DirectCast(Main.ColumnChooser.Items("HIDEC-SQLText"), ToolStripMenuItem).Checked)
+                Choose("HIDEC-Dur")
+                Choose("HIDEC-SQLText")
+                Assert.False(grid.Columns("Dur").Visible)
+                Assert.True(grid.Columns("SQLText").Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SortingBreaksTiesByLineNumber()
         Run(Sub()
                 OpenTrace("online.tracesql")
