@@ -76,6 +76,8 @@ Friend Class frmAddFavorite
 		Dim iFound As Short
 		
 		giAnswer = - 1
+		' The form is reused, so a separator ticked last time is cleared before this favorite is shown.
+		chkSeperatorBar.CheckState = System.Windows.Forms.CheckState.Unchecked
         If Action = "ADD" Then
             Me.Text = "Add favorite..."
             txtFilename.Enabled = False

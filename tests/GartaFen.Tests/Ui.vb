@@ -101,15 +101,15 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs body; when a form of type T opens meanwhile, reply is given to it. Returns whether it
-    ''' opened.
+    ''' Runs body; when a form of type T (named typeName, when given) opens meanwhile, reply is
+    ''' given to it. Returns whether it opened.
     ''' </summary>
-    Public Function Answer(Of T As Form)(reply As Action(Of T), body As Action) As Boolean
+    Public Function Answer(Of T As Form)(reply As Action(Of T), body As Action, Optional typeName As String = Nothing) As Boolean
         Dim answered As Boolean = False
         Dim tick As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler tick.Tick, Sub()
                                   For Each f As Form In Application.OpenForms
-                                      If TypeOf f Is T AndAlso f.Visible Then
+                                      If TypeOf f Is T AndAlso f.Visible AndAlso (typeName Is Nothing OrElse f.GetType().Name = typeName) Then
                                           tick.Stop()
                                           answered = True
                                           reply(DirectCast(f, T))
@@ -151,6 +151,25 @@ Public Module Ui
         End Try
         Return texts
     End Function
+
+    ''' <summary>
+    ''' Runs body; when a file dialog opens meanwhile, path is typed as its file name and its Open
+    ''' or Save button is pressed.
+    ''' </summary>
+    Public Sub ChooseFile(path As String, body As Action)
+        Answer(Of Form)(Sub(f)
+                            Dim all As New List(Of Control)
+                            Dim queue As New Queue(Of Control)({f})
+                            Do While queue.Count > 0
+                                For Each c As Control In queue.Dequeue().Controls
+                                    all.Add(c)
+                                    queue.Enqueue(c)
+                                Next
+                            Loop
+                            all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                            all.OfType(Of Button)().First(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", ""))).PerformClick()
+                        End Sub, body, "DialogForm")
+    End Sub
 
     ''' <summary>
     ''' Opens a trace as File > Open does after the file dialog, taking OK in the load options.
