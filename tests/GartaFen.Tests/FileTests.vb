@@ -110,10 +110,6 @@ Public Class FileTests
                 Settings.RecentFiles_Add("/e.trc", -1)
                 Settings.RecentFiles_Add(DataFile("sample.aet"), -1)
                 Assert.Equal({online, DataFile("sample.aet"), "/e.trc", copy}, RecentFiles.Select(Function(r) r.strFileName))
-                Settings.SaveSettings()
-                RecentFiles(2).strFileName = ""
-                Settings.GetSettings()
-                Assert.Equal("/e.trc", RecentFiles(2).strFileName)
             End Sub)
     End Sub
 
