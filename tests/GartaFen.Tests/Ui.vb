@@ -59,6 +59,9 @@ Public Module Ui
     ''' What frmMain_Load does once the licence check and splash are behind it.
     ''' </summary>
     Private Sub Start()
+        ' Mono's file dialog falls back to the desktop folder when the folder it used last is gone,
+        ' and then refuses every typed path while that folder is missing too.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         CurrentFile = New TraceFile
         grdTraceData = New TraceGridMain(Main.dgTraceGrid)
         CurrentFileData = New TraceData
