@@ -88,10 +88,12 @@ Public Class TraceFile
     End Sub
 
     Private Sub SeekToStart()
-        ' A zero or negative start leaves the pointer where it is. A negative start can come from
+        ' A zero or negative start goes back to the first byte. A negative start can come from
         ' LastPart or CustomAmt on a small file.
         If LoadInfo.StartAt > 0 Then
             Seek(TraceFileNum, LoadInfo.StartAt)
+        Else
+            Seek(TraceFileNum, 1)
         End If
     End Sub
 
@@ -199,7 +201,7 @@ Public Class TraceFile
         sData = UCase(LineInput(TraceFileNum))
         FileType = TraceFileType.Unknown
 
-        Do While iCount <= iTolerance And Not bValid And Not EOF(TraceFileNum)
+        Do While iCount <= iTolerance And Not bValid
 
             If sData.Contains("APPLICATION ENGINE") Then
                 bValid = True

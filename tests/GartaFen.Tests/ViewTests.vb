@@ -218,15 +218,22 @@ Public Class ViewTests
     <Fact>
     Public Sub ReloadSinceLastRefreshReadsOnlyWhatWasAdded()
         Run(Sub()
-                Dim path As String = TempTrace(Line(1, "COM Stmt=DELETE FROM PS_A"), Line(1, "COM Stmt=DELETE FROM PS_A"))
+                ' A trace whose only statement is its last line loads too.
+                Dim path As String = TempTrace(Line(1, "COM Stmt=DELETE FROM PS_A"))
                 OpenTrace(path)
-                IO.File.AppendAllLines(path, {Line(2, "COM Stmt=DELETE FROM PS_B"), Line(3, "COM Stmt=DELETE FROM PS_C")})
-                Dim texts As List(Of String) = Messages(Sub() Answer(Of frmLoadOptions)(Sub(f)
-                                                                                          f.optLoadOpt0SinceRef.Checked = True
-                                                                                          f.cmdOK.PerformClick()
-                                                                                      End Sub, Sub() Key(Main, Keys.F5)))
-                Assert.Equal(New String() {}, texts)
+                Assert.Equal({"PS_A"}, GridColumn("Table"))
+                Dim reload = Function(lines() As String) As List(Of String)
+                                 IO.File.AppendAllLines(path, lines)
+                                 Return Messages(Sub() Answer(Of frmLoadOptions)(Sub(f)
+                                                                                     f.optLoadOpt0SinceRef.Checked = True
+                                                                                     f.cmdOK.PerformClick()
+                                                                                 End Sub, Sub() Key(Main, Keys.F5)))
+                             End Function
+                Assert.Equal(New String() {}, reload({Line(2, "COM Stmt=DELETE FROM PS_B"), Line(3, "COM Stmt=DELETE FROM PS_C")}))
                 Assert.Equal({"PS_B", "PS_C"}, GridColumn("Table"))
+                ' A single new line is both the first and the last line read, and is still a statement.
+                Assert.Equal(New String() {}, reload({Line(4, "COM Stmt=DELETE FROM PS_D")}))
+                Assert.Equal({"PS_D"}, GridColumn("Table"))
             End Sub)
     End Sub
 
