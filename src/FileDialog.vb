@@ -69,6 +69,7 @@ Public Class FileDialog
         End If
         Response = d.ShowDialog
         FileName = d.FileName
+        d.Dispose()
 
         If Response = DialogResult.Cancel Then
             FileName = ""

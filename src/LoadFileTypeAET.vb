@@ -79,8 +79,9 @@ Public Class LoadFileTypeAET
 
             If bDataFollows Then
 
-                ' A %Select statement whose text has ended is stored now.
-                If bWasDML And bWasUpdateLine Then
+                ' A %Select statement whose text has ended is stored now, unless this line gives its
+                ' rows affected, which stores it below.
+                If bWasDML And bWasUpdateLine And Not strLine.StartsWith(strRowsUpdated) Then
 
                     bDataFollows = False
 
@@ -109,9 +110,9 @@ Public Class LoadFileTypeAET
 
                 ElseIf bWasUpdateLine Then
                     ' After the statement text, lines give parameter values in the form
-                    ' "name) value"; lines starting with "-- Bind " are skipped.
+                    ' "name) value"; lines starting with "-- Bind " or without a ")" are skipped.
 
-                    If Not strLine.StartsWith("-- Bind ") And Not bWasDML Then
+                    If Not strLine.StartsWith("-- Bind ") And Not bWasDML And strLine.IndexOf(")") > 0 Then
 
                         ' "-- 1) ABC" gives the name "1" and the value "ABC", and the first ":1"
                         ' becomes 'ABC'.

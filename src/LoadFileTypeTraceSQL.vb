@@ -50,7 +50,8 @@ Public Class LoadFileTypeTraceSQL
 
         ' Initialize the cursor data array
         ReDim SQLCursorData(0)
-        lLastCursorNum = 0
+        ' No cursor number matches the cache at first, so cursor 0 gets a searched slot too.
+        lLastCursorNum = Integer.MinValue
         iLastCursorIndex = 0
 
         StmtID = New TraceStatementID(Me.FileInfo.FileNum)
@@ -458,8 +459,8 @@ ReadNextBind_Empty:
     ''' <summary>
     ''' Returns the step name, or "NONE" when no marker is found. The check is case-sensitive and a
     ''' later marker overrides an earlier one. The DYNAMIC form takes the rest of the line, and the
-    ''' GETSTMT forms stop at the next comma. The offsets 13, 13 and 21 are the lengths of the
-    ''' markers.
+    ''' GETSTMT forms stop at the next comma, or at the line end when there is none. The offsets 13,
+    ''' 13 and 21 are the lengths of the markers.
     ''' </summary>
     Private Function GetCobolIdentifier(ByRef strText As String) As String
 
@@ -478,6 +479,7 @@ ReadNextBind_Empty:
         If iPos > 0 Then
             iPos = iPos + 13
             iPos2 = InStr(iPos, strText, ",", vbBinaryCompare)
+            If iPos2 = 0 Then iPos2 = Len(strText) + 1
             strCobolText = Mid$(strText, iPos, iPos2 - iPos)
 
         End If
@@ -486,6 +488,7 @@ ReadNextBind_Empty:
         If iPos > 0 Then
             iPos = iPos + 21
             iPos2 = InStr(iPos, strText, ",", vbBinaryCompare)
+            If iPos2 = 0 Then iPos2 = Len(strText) + 1
             strCobolText = Mid$(strText, iPos, iPos2 - iPos)
 
         End If

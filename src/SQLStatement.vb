@@ -131,7 +131,8 @@ Public Class SQLStatement
         End While
 
         iEnd = iLen
-        If iEnd = strText.Length Then iEnd += 1
+        ' Only a name that runs to the last character ends past it.
+        If iEnd = strText.Length And TraceParser.IsAlphabetic(sCurrent) Then iEnd += 1
         GetSELECTTableName = UCase(Mid(strText, iStart, iEnd - iStart))
 
         sTmp = Mid(strText, iEnd).ToUpper

@@ -128,6 +128,7 @@ Public Class TraceFile
 
             If bOpened Then
                 bOpened = ValidTraceFile()
+                If Not bOpened Then FileClose(iFileNumTemp)
             End If
             If bOpened Then
                 SeekToStart()

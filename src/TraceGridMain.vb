@@ -86,13 +86,14 @@ Public Class TraceGridMain
     End Sub
 
     ''' <summary>
-    ''' Returns the hidden ArrayNo of the first selected row, not the visible line number.
+    ''' Returns the hidden ArrayNo of the current cell's row, not the visible line number. Copy
+    ''' Entire Grid clears the selection but keeps the current cell.
     ''' </summary>
     Public Property CurrentIndex() As Integer
-        'Returns the currently selected line number as an integer, or returns 1 if none selected
+        'Returns the current line number as an integer, or returns 1 if there is no current cell
         Get
             If Not IsNothing(grdTraceGrid.CurrentCell) Then
-                Return CInt(grdTraceGrid.SelectedRows(0).Cells("ArrayNo").Value)
+                Return CInt(grdTraceGrid.CurrentCell.OwningRow.Cells("ArrayNo").Value)
             Else
                 Return 1
             End If
@@ -219,7 +220,7 @@ Public Class TraceGridMain
                         Next strTable
                     End If
 
-                    strDistinctTables.TrimEnd(New Char() {vbCr})
+                    strDistinctTables = strDistinctTables.TrimEnd(New Char() {vbCr, vbLf})
 
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(strDistinctTables)
@@ -230,8 +231,9 @@ Public Class TraceGridMain
 
     Public Sub SelectNext()
         'Selects the next row in the grid
-        If grdTraceGrid.SelectedRows.Count > 0 And grdTraceGrid.SelectedRows(0).Index < grdTraceGrid.RowCount Then
-            grdTraceGrid.CurrentCell = grdTraceGrid.SelectedRows(0).Cells(1)
+        ' The row below the selected one becomes current, in its first visible column.
+        If grdTraceGrid.SelectedRows.Count > 0 AndAlso grdTraceGrid.SelectedRows(0).Index < grdTraceGrid.RowCount - 1 Then
+            CurrentRow = grdTraceGrid.SelectedRows(0).Index + 1
         End If
     End Sub
 
@@ -329,15 +331,19 @@ Public Class TraceGridMain
 
             'Different compare methods based on 'Regular Expressions' checkbox
             If (frmMain.chkRegEx.CheckState <> CheckState.Unchecked) Then
-                'Regular expressions
-                Dim digitRegEx As New System.Text.RegularExpressions.Regex(AllSettings.FilterText)
-                gmHasResults = digitRegEx.Match(strLineText)
+                'Regular expressions; a pattern that is not valid matches no line
+                Try
+                    Dim digitRegEx As New System.Text.RegularExpressions.Regex(AllSettings.FilterText)
+                    gmHasResults = digitRegEx.Match(strLineText)
 
-                If gmHasResults.Success Then
-                    bDisplay = True
-                Else
+                    If gmHasResults.Success Then
+                        bDisplay = True
+                    Else
+                        bDisplay = False
+                    End If
+                Catch ex As ArgumentException
                     bDisplay = False
-                End If
+                End Try
             Else
                 'Regular string compare
                 Dim intGotIt As Integer

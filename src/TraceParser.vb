@@ -203,10 +203,10 @@ ErrorHandler:
         lStartPos = InStr(1, strText, chrFindText, CompareMethod.Text)
 
         Do While lStartPos > 0
-            ' One character is removed at each match, and the search resumes after the
+            ' The found text is removed at each match, and the search resumes after the
             ' inserted text so replacement text containing the find text is not matched again.
             ' Matching ignores case, and strText is changed in place.
-            strText = Mid$(strText, 1, lStartPos - 1) & chrReplaceText & Mid$(strText, lStartPos + 1)
+            strText = Mid$(strText, 1, lStartPos - 1) & chrReplaceText & Mid$(strText, lStartPos + Len(chrFindText))
             lStartPos = InStr(lStartPos + Len(chrReplaceText), strText, chrFindText, CompareMethod.Text)
         Loop
 
@@ -603,8 +603,7 @@ ErrorHandler:
 
     ''' <summary>
     ''' Upper-cases everything outside single-quoted literals; the quote marks and literal text
-    ''' are copied unchanged. A quote followed directly by another quote does not toggle the
-    ''' state.
+    ''' are copied unchanged. A doubled quote is copied whole and does not toggle the state.
     ''' </summary>
     Private Shared Function UCaseSQLStatement(ByRef strText As String) As String
 
@@ -617,7 +616,11 @@ ErrorHandler:
 
         strNewText = ""
         For iChar = 1 To Len(strText)
-            If Mid$(strText, iChar, 1) = "'" And Mid$(strText, iChar, 2) <> "''" Then
+            If Mid$(strText, iChar, 2) = "''" Then
+                ' The first mark is copied here and the second below, so neither toggles.
+                strNewText = strNewText & "'"
+                iChar = iChar + 1
+            ElseIf Mid$(strText, iChar, 1) = "'" Then
                 If bInQuotes Then
                     bInQuotes = False
                 Else

@@ -204,10 +204,10 @@ Public Class TraceSettings
                     End Select
                 Next x
                 If Len(VersionNumber) > 0 Then
-                    ' Only the first three characters of the stored version are compared. A stored
-                    ' "3.2.15" gives "3.2", which must equal the running Major & "." & Minor, or
-                    ' every option is reset to defaults.
-                    If Not Mid(VersionNumber, 1, 3) = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor Then
+                    ' Only the major and minor parts of the stored version are compared. A stored
+                    ' "3.2.15" must begin with the running Major & "." & Minor & ".", here "3.2.",
+                    ' or every option is reset to defaults.
+                    If Not (VersionNumber & ".").StartsWith(My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & ".") Then
                         DoneOptions = False
                     End If
                 Else
@@ -440,13 +440,13 @@ Public Class TraceSettings
         (NewFileItem.strFileName <> AllSettings.strTraceFilename) Then Start = 1
 
         ' Each pass puts the carried item in slot i and carries the old one down. It stops when
-        ' the old one has the new file's name (compared with case here), which removes the
+        ' the old one has the new file's name (ignoring case, as above), which removes the
         ' duplicate, and otherwise the item in slot 3 falls off. With Start = 1, adding E to
         ' A,B,C,D gives A,E,B,C, and adding C gives A,C,B,D.
         For i = Start To 3
             NewFileItem = RecentFiles(i)
             RecentFiles(i) = FilesItem
-            If NewFileItem.strFileName = strNewFileName Then
+            If UCase(NewFileItem.strFileName) = UCase(strNewFileName) Then
                 Exit For
             Else
                 FilesItem = NewFileItem

@@ -115,7 +115,8 @@ Public Class WaitingForm
         Me.lblRecords.Text = CStr(iCurrentRow)
         lblRecords.Refresh()
 
-        dblThisPercent = iCurrentRow / (prgTraceBar.Maximum + 1)
+        ' Maximum is iUpBound + 1, so row iUpBound gives 100%.
+        dblThisPercent = iCurrentRow / (prgTraceBar.Maximum - 1)
 
         strThisPercent = dblThisPercent.ToString("00%")
         lblPercent.Text = strThisPercent

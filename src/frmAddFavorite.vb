@@ -60,6 +60,8 @@ Friend Class frmAddFavorite
 			Me.Close()
 			
 		Else
+			' The stored favorite is the base, so its type and save point are kept.
+			OneFavorite = Favorites(CShort(Action))
 			OneFavorite.strDisplayAs = txtDisplayAs.Text
             OneFavorite.strLocation = txtFilename.Text
             ThisFavorite = CShort(Action) ' display this menu item

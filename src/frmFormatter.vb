@@ -62,6 +62,7 @@ Public Class frmFormatter
     End Sub
 
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
-        My.Computer.Clipboard.SetText(txtSQLText.Text)
+        ' The clipboard takes no empty text, so an empty box copies nothing.
+        If txtSQLText.Text <> "" Then My.Computer.Clipboard.SetText(txtSQLText.Text)
     End Sub
 End Class

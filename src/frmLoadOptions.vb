@@ -56,9 +56,9 @@ Friend Class frmLoadOptions
                 ' bValid set here means the entry is rejected and the dialog stays open.
                 bValid = True
             Else
-                ' Numeric text above 32,767 passes IsNumeric but makes CShort throw, so no message
-                ' is shown. Fractions are rounded, e.g. "2.5" becomes 2.
-                If CShort(txtCustomAmt.Text) <= 0 Then
+                ' An amount above 32,767, which the setting cannot hold, is refused too. Fractions
+                ' are rounded, e.g. "2.5" becomes 2.
+                If CDbl(txtCustomAmt.Text) > Short.MaxValue OrElse CShort(txtCustomAmt.Text) <= 0 Then
                     bValid = True
                 Else
                     ' The amount is in K, per the label beside the box. PreLoad shows it again

@@ -399,10 +399,10 @@ bummer:
 
     Public Sub UnloadAll()
 
-        ' If any forms are open, unload them
+        ' If any forms are open, unload them. A closed form leaves OpenForms, so a copy is walked.
         Dim loadedForm As System.Windows.Forms.Form
 
-        For Each loadedForm In My.Application.OpenForms
+        For Each loadedForm In New ArrayList(My.Application.OpenForms)
             loadedForm.Close()
         Next loadedForm
 
@@ -454,6 +454,8 @@ bummer:
             ' every view.
             strFileToView = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "temp_trace.tmp"
             bIsSaveOK = SaveTraceFile(strFileToView)
+            ' SaveTraceFile has shown its error, and a stale copy is not opened.
+            If Not bIsSaveOK Then Exit Sub
         Else
             strFileToView = AllSettings.strTraceFilename
         End If
@@ -468,8 +470,13 @@ bummer:
         ' nAns starts as Yes, so other editors and smaller files open without a prompt. No and
         ' Cancel both open nothing.
         If nAns = MsgBoxResult.Yes Then
-            ' The file path is quoted so spaces in it survive the command line.
-            dRetVal = Shell(AllSettings.txtTextEditor & " """ & strFileToView & """", vbNormalFocus)
+            ' The file path is quoted so spaces in it survive the command line. An editor that is
+            ' not there throws rather than returning 0.
+            Try
+                dRetVal = Shell(AllSettings.txtTextEditor & " """ & strFileToView & """", vbNormalFocus)
+            Catch ex As IO.FileNotFoundException
+                dRetVal = 0
+            End Try
             If dRetVal = 0.0# Then MsgBox("Error opening your trace file in the specified viewer.")
         End If
 
@@ -754,6 +761,7 @@ bummer:
 traperror:
         ' Returns False only after showing the error. Callers need not report it again.
         SaveTraceFile = False
+        FileClose(iHandleB, iHandleA)
         MsgBox("Encountered an error saving the trace file. " & vbCr & "Error: " & Err.Description, MsgBoxStyle.OkOnly, "Error saving trace file")
 
     End Function
@@ -816,7 +824,7 @@ traperror:
     End Sub
 
     Private Sub dgTraceGrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgTraceGrid.KeyDown
-        If e.Modifiers = Keys.Enter Then
+        If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             cmdLineDetail_Click(sender, e)
         End If
@@ -1172,15 +1180,17 @@ traperror:
             ' Mono leaves FirstDisplayedCell Nothing until it is set.
             If IsNothing(clickedCell) Then clickedCell = dgTraceGrid.CurrentCell
         End If
-        ' Cell 5 of the row is taken as the table name, without its trailing "+". This needs a
-        ' right-clicked cell or at least one displayed cell.
-        With clickedCell.OwningRow.Cells(5).Value
-            Tno = .TrimEnd("+")
+        ' Cell 5 of the row is taken as the table name, without its trailing "+". With no
+        ' right-clicked, displayed or current cell there is no table to hide.
+        If Not IsNothing(clickedCell) Then
+            With clickedCell.OwningRow.Cells(5).Value
+                Tno = .TrimEnd("+")
 
-        End With
-        TName = "Hide table " + Tno
-        cchooser = ColumnChooser.Items().Add(TName)
-        cchooser.Name = "HIDET-" & Tno
+            End With
+            TName = "Hide table " + Tno
+            cchooser = ColumnChooser.Items().Add(TName)
+            cchooser.Name = "HIDET-" & Tno
+        End If
         If Not IsNothing(HiddenTables) AndAlso HiddenTables.Count > 0 Then
             ColumnChooser.Items.Add("-")
             cchooser = ColumnChooser.Items.Add("Show Hidden Table...")
@@ -1233,6 +1243,9 @@ traperror:
         If e.Button = Windows.Forms.MouseButtons.Right Then ' user clicked on right-mouse button
             Dim hti As DataGridView.HitTestInfo = dgTraceGrid.HitTest(e.X, e.Y)
             clickedHeader = False
+            ' A right-click outside the cells falls back to a displayed cell, not the last one
+            ' clicked, whose row may be gone.
+            clickedCell = Nothing
 
             If hti.Type = DataGridViewHitTestType.ColumnHeader Then
                 clickedHeader = True

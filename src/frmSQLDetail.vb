@@ -238,7 +238,7 @@ Partial Friend Class frmSQLDetail
                 'We are in the text
                 If Mid(strInTextHolder, iCurrChar, 2) = "''" Then
                     'This is just a double quote - get rid of the 2nd one
-                    strInTextHolder = Mid(strInTextHolder, 1, iCurrChar) & Mid(strInTextHolder, iCurrChar + 2, Len(strInTextHolder) - iCurrChar - 3)
+                    strInTextHolder = Mid(strInTextHolder, 1, iCurrChar) & Mid(strInTextHolder, iCurrChar + 2, Len(strInTextHolder) - iCurrChar - 1)
                 ElseIf Not bInQuotes Then
                     bInQuotes = True
                 Else
@@ -499,7 +499,7 @@ ErrorHandler:
 
                     If Mid(strText, iCurrChar, 2) = "''" Then
                         'This is just a double quote - get rid of the 2nd one
-                        strText = Mid(strText, 1, iCurrChar) & Mid(strText, iCurrChar + 2, Len(strText) - iCurrChar - 3)
+                        strText = Mid(strText, 1, iCurrChar) & Mid(strText, iCurrChar + 2, Len(strText) - iCurrChar - 1)
                     End If
 
                 Loop

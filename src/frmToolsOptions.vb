@@ -107,6 +107,9 @@ Friend Class frmToolsOptions
         If Not IsNumeric(val) Then
             bIsOk = False
             strError = "Please enter only numbers for this field."
+        ElseIf CDbl(val) > Short.MaxValue Then
+            bIsOk = False
+            strError = "Enter a number no greater than " & Short.MaxValue & "."
         ElseIf CShort(val) <= 0 Then
             bIsOk = False
             strError = "Enter a number greater than 0."
@@ -179,10 +182,15 @@ Friend Class frmToolsOptions
         AllSettings.txtReadEndAmt = txtReadEndAmt.Text
         AllSettings.txtNoPromptSmallFiles = chkNoPromptSmallFiles.CheckState
 
-        AllSettings.iStatementIDStart = CShort(txtIDStart.Text)
-        AllSettings.iStatementIDLen = CShort(txtIDLen.Text)
-        AllSettings.iDurationStart = CShort(txtDurationStart.Text)
-        AllSettings.iDurationLen = CShort(txtDurationLen.Text)
+        ' Only the boxes that Validate_Screen checked are stored; the others keep their values.
+        If _optIDOpt_1.Checked Then
+            AllSettings.iStatementIDStart = CShort(txtIDStart.Text)
+            AllSettings.iStatementIDLen = CShort(txtIDLen.Text)
+        End If
+        If chkShowDuration.Checked And _optDurationOption_1.Checked Then
+            AllSettings.iDurationStart = CShort(txtDurationStart.Text)
+            AllSettings.iDurationLen = CShort(txtDurationLen.Text)
+        End If
 
         AllSettings.txtShowDuration = chkShowDuration.CheckState
 
@@ -279,10 +287,10 @@ Friend Class frmToolsOptions
 
     Private Sub AllSettings_ToScreen()
 
-        ' The checkbox must be set before the text. A non-blank comment string fires
-        ' txtCommentChar_TextChanged and turns the box back on, whatever was saved.
-        chkCommentInsert.CheckState = AllSettings.iInsComment
+        ' The text must be set before the checkbox. A non-blank comment string fires
+        ' txtCommentChar_TextChanged and turns the box on, so the saved state is put after it.
         txtCommentChar.Text = AllSettings.strInsChar
+        chkCommentInsert.CheckState = AllSettings.iInsComment
 
         If AllSettings.iInsertGrid = 1 Then
             _optInsertDisplay_0.Checked = True
@@ -318,9 +326,9 @@ Friend Class frmToolsOptions
         ' SQL Reports
         '--------------
         txtRepFileType.Text = AllSettings.txtRepFileType
-        ' The same order applies here: non-blank prefix text at 1895 checks chkPrefixReport again.
-        chkPrefixReport.CheckState = CShort(AllSettings.txtPrefixReport)
+        ' The same order applies here: non-blank prefix text checks chkPrefixReport.
         txtPrefixRepChar.Text = AllSettings.txtPrefixRepChar
+        chkPrefixReport.CheckState = CShort(AllSettings.txtPrefixReport)
         chkUseCobolIdent.CheckState = AllSettings.bRepCobolIdent * -1
         chkUseSQLStart.CheckState = AllSettings.bRepSQLBeginOpt * -1
         txtSQLBegin.Text = AllSettings.txtRepSQLBeginChar

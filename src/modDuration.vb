@@ -65,9 +65,12 @@ Public Class TraceStatementID
         Loop
         Seek(iFileNum, iFilePos)
 
-        ' With fewer than three matches, the first word of the last matching line is taken as the
-        ' ID.
-        If iIgnoredRows < 3 Then
+        ' With no match no column is used. With fewer than the four matches that the sequence
+        ' search compares, the first word of the last matching line is taken as the ID.
+        If iIgnoredRows = 0 Then
+            iStart = -1
+            iLen = -1
+        ElseIf iIgnoredRows < 4 Then
             'Something went wrong...  Take a risk.
             iStart = 1
             iLen = TraceParser.WordStart(sLine(iIgnoredRows - 1), 2, 1, 1) - 1
@@ -127,9 +130,9 @@ Public Class TraceStatementID
             Do While iCol > 1 And Mid(strLines(0), iCol, 1) = " "
                 iCol = iCol - 1
             Loop
-            ' For "ab 17 x" matched at column 5, iPos is 3 and iLen is 3, so the field is " 17"
-            ' with its leading space. GetStatementID trims it.
-            iLen = iPos2 - iCol - 1
+            ' For "ab 17 x" matched at column 5, iPos is 3 and iLen is 4, so the field is " 17 "
+            ' with its spaces, and for "ab 17x" it is " 17". GetStatementID trims it.
+            iLen = iPos2 - iCol
             iPos = iCol + 1
         Else
             iLen = -1
@@ -152,8 +155,8 @@ Public Class TraceStatementID
             GetStatementID = ""
         Else
             ' A line too short for the column gives "###". For example, iStart 3 and iLen 3
-            ' against a 6-character line gives 6 >= 6.
-            If iStart + iLen >= Len(strLine) Then
+            ' need a line of at least 5 characters.
+            If iStart + iLen - 1 > Len(strLine) Then
                 GetStatementID = "###"
             Else
                 GetStatementID = Trim(Mid(strLine, iStart, iLen))

@@ -86,6 +86,9 @@ Public Class FileTests
                 Dim texts As List(Of String) = Messages(Sub() Main.mnuViewTraceFile_Click(Nothing, Nothing), DialogResult.No)
                 Assert.Single(texts)
                 Assert.StartsWith("Do you really want to open this file in Notepad?", texts(0))
+                ' An editor that is not there is reported.
+                AllSettings.txtTextEditor = TempName(".sh")
+                Assert.Equal({"Error opening your trace file in the specified viewer."}, Messages(Sub() Main.mnuViewTraceFile_Click(Nothing, Nothing)))
                 IO.File.Delete(big)
             End Sub)
     End Sub
@@ -158,7 +161,7 @@ Public Class FileTests
     Public Sub EditFavoritesMovesRenamesAndDeletes()
         Run(Sub()
                 For i As Integer = 1 To 3
-                    Favorites(i) = New FavoriteItemData With {.strDisplayAs = "ABC".Substring(i - 1, 1), .strLocation = "/" & i}
+                    Favorites(i) = New FavoriteItemData With {.strDisplayAs = "ABC".Substring(i - 1, 1), .strLocation = "/" & i, .lLastSavePos = i * 100}
                 Next
                 AllSettings.iFavoriteCount = 3
                 Main.Favorites_Update()
@@ -185,6 +188,8 @@ Public Class FileTests
                 Assert.Equal(2, AllSettings.iFavoriteCount)
                 Assert.Equal({"&1 A", "&2 Bee"}, {Main.mnuFavoriteItem(1).Text, Main.mnuFavoriteItem(2).Text})
                 Assert.Equal({"/1", "/2"}, {Favorites(1).strLocation, Favorites(2).strLocation})
+                ' The renamed one keeps its save point.
+                Assert.Equal(200, Favorites(2).lLastSavePos)
                 Assert.False(Main.mnuFavoriteItem(3).Available)
             End Sub)
     End Sub

@@ -8,13 +8,18 @@ Public Class ToolTests
         Run(Sub()
                 Dim shown As New List(Of String)
                 Dim texts As New List(Of String)
+                ' A box saved off stays off beside its saved text.
+                AllSettings.iInsComment = 0
                 Answer(Of frmToolsOptions)(Sub(f)
-                                               shown.AddRange({f.txtErrorLines.Text, f.txtTraceFileTypes.Text, f.lblTextEditor.Text, CStr(f._optIDOpt_2.Checked)})
+                                               shown.AddRange({f.txtErrorLines.Text, f.txtTraceFileTypes.Text, f.lblTextEditor.Text, CStr(f._optIDOpt_2.Checked),
+                                                               CStr(f.chkCommentInsert.Checked), CStr(f.chkPrefixReport.Checked)})
                                                f._optIDOpt_1.Checked = True
                                                f.txtIDStart.Text = "abc"
                                                texts.AddRange(Messages(Sub() f.cmdApply.PerformClick()))
                                                f.txtIDStart.Text = "0"
                                                texts.AddRange(Messages(Sub() f.cmdApply.PerformClick()))
+                                               ' Letters left in a box that the chosen option does not use are not saved.
+                                               f.txtIDStart.Text = "abc"
                                                f._optIDOpt_2.Checked = True
                                                f.chkPrefixReport.Checked = True
                                                f.txtPrefixRepChar.Text = ""
@@ -25,11 +30,11 @@ Public Class ToolTests
                                                f.txtErrorLines.Text = "200"
                                                f.cmdCancel.PerformClick()
                                            End Sub, Sub() Main.mnuToolsOptions_Click(Nothing, Nothing))
-                Assert.Equal({"5000", "*.trc; *.tracesql; *.AET", "Notepad.exe", "True"}, shown)
+                Assert.Equal({"5000", "*.trc; *.tracesql; *.AET", "Notepad.exe", "True", "False", "False"}, shown)
                 Assert.Equal({"Please enter only numbers for this field.", "Enter a number greater than 0.",
                               "Comment using what character?  Please specify in the box below the option."}, texts)
                 Settings.GetSettings()
-                Assert.Equal({"100", "#", "1"}, {AllSettings.txtErrorLines, AllSettings.txtPrefixRepChar, AllSettings.txtPrefixReport})
+                Assert.Equal({"100", "#", "1", "0", "0"}, {AllSettings.txtErrorLines, AllSettings.txtPrefixRepChar, AllSettings.txtPrefixReport, CStr(AllSettings.iInsComment), CStr(AllSettings.iStatementIDStart)})
             End Sub)
     End Sub
 
@@ -80,7 +85,9 @@ Public Class ToolTests
                                             seen.Add(f.txtSQLText.Text)
                                             Press(f.btnClear)
                                             seen.Add(f.txtSQLText.Text)
-                                            Clipboard.SetText("delete from ps_y")
+                                            ' Copy with nothing to copy does nothing.
+                                            Press(f.btnCopy)
+                                            Clipboard.SetText("delete from ps_y where n = 'o''neil' and k = 1")
                                             Press(f.btnPaste)
                                             seen.Add(f.txtSQLText.Text)
                                             Press(f.btnFormat)
@@ -92,8 +99,9 @@ Public Class ToolTests
                 ' Esc closes the dialog; disposing it instead leaves the main window disabled under Mono.
                 Assert.False(formatter.Visible OrElse formatter.IsDisposed)
                 Assert.Equal("SELECT A," & vbCrLf & "  B" & vbCrLf & "FROM PS_X" & vbCrLf & "WHERE C = 1", WithoutTrailingSpaces(seen(0)))
-                Assert.Equal({"", "delete from ps_y"}, {seen(1), seen(2)})
-                Assert.Equal("DELETE" & vbCrLf & "FROM PS_Y", WithoutTrailingSpaces(seen(3)))
+                Assert.Equal({"", "delete from ps_y where n = 'o''neil' and k = 1"}, {seen(1), seen(2)})
+                ' A doubled quote keeps the rest of its literal as it is, and the text after it is read as SQL.
+                Assert.Equal("DELETE" & vbCrLf & "FROM PS_Y" & vbCrLf & "WHERE N = 'o'neil'" & vbCrLf & "  AND K = 1", WithoutTrailingSpaces(seen(3)))
             End Sub)
     End Sub
 

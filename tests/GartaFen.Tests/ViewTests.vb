@@ -20,10 +20,13 @@ Public Class ViewTests
                                               f.optLoadOpt3Custom.Checked = True
                                               f.txtCustomAmt.Text = "abc"
                                               texts = Messages(Sub() f.cmdOK.PerformClick())
+                                              ' More K than the setting can hold is refused the same way.
+                                              f.txtCustomAmt.Text = "40000"
+                                              texts.AddRange(Messages(Sub() f.cmdOK.PerformClick()))
                                               f.txtCustomAmt.Text = "1"
                                               f.cmdOK.PerformClick()
                                           End Sub, Sub() CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadNew))
-                Assert.Equal({"Enter a valid number of bytes to load."}, texts)
+                Assert.Equal({"Enter a valid number of bytes to load.", "Enter a valid number of bytes to load."}, texts)
                 Assert.True(CurrentFile.IsLoaded)
                 Assert.Equal(1, AllSettings.iLastRefreshReadAmt)
 
@@ -90,6 +93,35 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Public Sub AutoStatementIdFindsTheCounterColumnOrTakesTheFirstWord()
+        Run(Sub()
+                AllSettings.txtStatementIDOpt = "0"
+                Dim counted = Function(n As Integer) Enumerable.Range(1, n).Select(Function(i) "PSAPPSRV.1 (1) 1-" & i & ",10.00.00 Cur#1.1.DB RC=0 Dur=0.1 COM Stmt=DELETE FROM PS_A").ToArray()
+                ' The counter's last digit is followed by a comma, not a space.
+                OpenTrace(TempTrace(counted(4)))
+                Assert.Equal("1-1", CurrentFileData.AllData(0).StatementID)
+                ' Three lines are too few for the counter, so the first word is taken.
+                OpenTrace(TempTrace(counted(3)))
+                Assert.Equal("PSAPPSRV.1", CurrentFileData.AllData(0).StatementID)
+                ' No sampled line has a marker.
+                OpenTrace(TempTrace("UPDATE PS_X SET A = 1"))
+                Assert.True(CurrentFile.IsLoaded)
+                Assert.Equal({"N/A"}, GridColumn("Action"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StepMarkersAndSelectTablesAreReadToTheirEnd()
+        Run(Sub()
+                OpenTrace(TempTrace(
+                    Line(2, "GETSTMT Stmt=HR_JOB_SEL"),
+                    Line(2, "COM Stmt=SELECT EMPLID FROM PS_JOB;")))
+                Assert.Equal("HR_JOB_SEL", CurrentFileData.AllData(0).StepName)
+                Assert.Equal("PS_JOB", CurrentFileData.AllData(0).TableName)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AppEngineTraceGivesStepsRowsDurationsAndBinds()
         Run(Sub()
                 OpenTrace("sample.aet")
@@ -103,6 +135,18 @@ Public Class ViewTests
                 ' Only show when rows were updated
                 Main.chkUpdatedRows.Checked = True
                 Assert.Equal({"UPDATE", "INSERT"}, GridColumn("Action"))
+
+                ' A line with no ")" among the binds, and a %Select whose rows line follows its "/".
+                OpenTrace(TempTrace("PeopleTools 8.49 - Application Engine",
+                                    "-- 10.15.00 .......(A.MAIN.Step01) (SQL)",
+                                    "UPDATE PS_JOB SET COMMENTS = 'X' WHERE EMPLID = :1", "/",
+                                    "-- Bind variables:", "-- 1) KU0001", "", "-- Row(s) affected: 2",
+                                    "-- 10.15.02 .......(A.MAIN.Step02) (Do Select)",
+                                    "%Select(EMPLID) SELECT EMPLID FROM PS_JOB", "/", "-- Row(s) affected: 1",
+                                    "-- 10.15.03 Application Engine ended normally"))
+                all = CurrentFileData.AllData
+                Assert.Equal({"UPDATE PS_JOB SET COMMENTS = 'X' WHERE EMPLID = 'KU0001'", "SELECT EMPLID FROM PS_JOB"}, all.Select(Function(t) t.SQLText))
+                Assert.Equal({2.0, 1}, all.Select(Function(t) t.RowsUpdated))
             End Sub)
     End Sub
 
@@ -134,6 +178,10 @@ Public Class ViewTests
                 Press(Main.cmdApplyFilter)
                 Assert.Equal({"UPDATE", "DELETE"}, GridColumn("Action"))
                 Assert.Equal({"ku0002", "^(UPDATE|DELETE) "}, Main.txtFilterText.Items.Cast(Of String))
+                ' A pattern that is not valid matches nothing.
+                Main.txtFilterText.Text = "(UPDATE"
+                Press(Main.cmdApplyFilter)
+                Assert.Equal({"N/A"}, GridColumn("Action"))
                 Press(Main.chkUseFilter)
                 Assert.Equal(5, grdTraceData.Rows)
             End Sub)
@@ -151,11 +199,17 @@ Public Class ViewTests
                 GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.dgTraceGrid, {New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
                 Choose("HIDET-PS_PERSONAL_DATA")
                 Assert.Equal({"INSERT", "UPDATE", "DELETE"}, GridColumn("Action"))
+                ' A right-click below the rows offers a shown table, not the one just hidden.
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.dgTraceGrid, {New MouseEventArgs(MouseButtons.Right, 1, 5, Main.dgTraceGrid.Height - 5, 0)})
+                Assert.Null(Main.ColumnChooser.Items("HIDET-PS_PERSONAL_DATA"))
                 Choose("COPYDISTINCT")
-                Assert.Equal("PS_JOB" & vbCrLf & "PS_AUDIT_TBL" & vbCrLf, Clipboard.GetText())
+                Assert.Equal("PS_JOB" & vbCrLf & "PS_AUDIT_TBL", Clipboard.GetText())
+                grdTraceData.CurrentRow = 1
                 Choose("COPYGRID")
                 Assert.Contains("UPDATE", Clipboard.GetText())
                 Assert.DoesNotContain("PS_PERSONAL_DATA", Clipboard.GetText())
+                ' The copy leaves no row selected; the current row is still the one in view.
+                Assert.Equal("UPDATE", CurrentFileData.CurrentTraceLine.Action)
             End Sub)
     End Sub
 
@@ -212,6 +266,8 @@ Public Class ViewTests
                 Assert.Equal(row + 2 & " of 4", seen(3))
                 Assert.Equal("EMPLID", seen(4))
                 Assert.StartsWith("INSERT INTO PS_JOB (EMPLID," & vbCrLf, seen(5))
+                ' Enter on the grid itself opens the detail too.
+                Assert.True(Answer(Of frmSQLDetail)(Sub(f) f.Close(), Sub() Key(Main.dgTraceGrid, Keys.Enter)))
             End Sub)
     End Sub
 
