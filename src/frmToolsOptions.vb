@@ -78,6 +78,10 @@ Friend Class frmToolsOptions
             If bProceed Then bProceed = Validate_PosNumeric(txtDurationLen, 4)
         End If
 
+        ' The error tolerance is read back through CShort, and a value it refuses resets every
+        ' setting.
+        If bProceed Then bProceed = Validate_PosNumeric(txtErrorLines, 4)
+
         If bProceed Then
             If chkPrefixReport.Checked And Trim$(txtPrefixRepChar.Text) = "" Then
                 MsgBox("Comment using what character?  Please specify in the box below the option.", MsgBoxStyle.OkOnly, "Please fix this...")

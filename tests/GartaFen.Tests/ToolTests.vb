@@ -25,6 +25,9 @@ Public Class ToolTests
                                                f.txtPrefixRepChar.Text = ""
                                                texts.AddRange(Messages(Sub() f.cmdApply.PerformClick()))
                                                f.txtPrefixRepChar.Text = "#"
+                                               ' More lines than the setting can hold would reset every setting on the next read.
+                                               f.txtErrorLines.Text = "50000"
+                                               texts.AddRange(Messages(Sub() f.cmdApply.PerformClick()))
                                                f.txtErrorLines.Text = "100"
                                                f.cmdApply.PerformClick()
                                                f.txtErrorLines.Text = "200"
@@ -32,7 +35,8 @@ Public Class ToolTests
                                            End Sub, Sub() Main.mnuToolsOptions_Click(Nothing, Nothing))
                 Assert.Equal({"5000", "*.trc; *.tracesql; *.AET", "Notepad.exe", "True", "False", "False"}, shown)
                 Assert.Equal({"Please enter only numbers for this field.", "Enter a number greater than 0.",
-                              "Comment using what character?  Please specify in the box below the option."}, texts)
+                              "Comment using what character?  Please specify in the box below the option.",
+                              "Enter a number no greater than 32767."}, texts)
                 Settings.GetSettings()
                 Assert.Equal({"100", "#", "1", "0", "0"}, {AllSettings.txtErrorLines, AllSettings.txtPrefixRepChar, AllSettings.txtPrefixReport, CStr(AllSettings.iInsComment), CStr(AllSettings.iStatementIDStart)})
             End Sub)
