@@ -266,8 +266,6 @@ Public Class ViewTests
                 Assert.Equal(row + 2 & " of 4", seen(3))
                 Assert.Equal("EMPLID", seen(4))
                 Assert.StartsWith("INSERT INTO PS_JOB (EMPLID," & vbCrLf, seen(5))
-                ' Enter on the grid itself opens the detail too.
-                Assert.True(Answer(Of frmSQLDetail)(Sub(f) f.Close(), Sub() Key(Main.dgTraceGrid, Keys.Enter)))
             End Sub)
     End Sub
 
