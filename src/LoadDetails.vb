@@ -10,8 +10,8 @@ Public Class LoadDetails
     Public LastModified As Date
 
     ''' <summary>
-    ''' Values are the giAnswer codes from frmLoadOptions; -1 cancels, and unprompted small files
-    ''' use 4.
+    ''' Values are the giAnswer codes from frmLoadOptions; DoNotLoad cancels, and unprompted small
+    ''' files use EntireFile.
     ''' </summary>
     Public Enum LoadSelection
         DoNotLoad = -1

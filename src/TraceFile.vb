@@ -151,11 +151,9 @@ Public Class TraceFile
             frmLoadOptions.PreLoad(LoadInfo)
             frmLoadOptions.ShowDialog()
         Else
-            ' 4 is EntireFile.
-            giAnswer = 4
+            giAnswer = LoadDetails.LoadSelection.EntireFile
         End If
-        ' -1 is DoNotLoad.
-        If giAnswer = -1 Then
+        If giAnswer = LoadDetails.LoadSelection.DoNotLoad Then
             GetFileLoadOptions = False
             LoadCancelled = True
         Else

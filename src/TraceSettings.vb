@@ -405,8 +405,8 @@ Public Class TraceSettings
                 ' first character is not read.
                 Setting = Mid(Entry, 4, 12)
                 Index = Mid(Entry, 2, 2)
-                ' Entries with an index above 30 are skipped.
-                If Index <= 30 Then
+                ' Entries with an index above FAVORITES_MAX are skipped.
+                If Index <= FAVORITES_MAX Then
                     Select Case Setting
                         Case "TypeAndName"
                             ' The value holds the type in its first character and the display text

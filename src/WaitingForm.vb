@@ -38,8 +38,8 @@ Public Class WaitingForm
         TotalBytes = FileDetails.FileSize
         strFileName = TraceParser.FilePath_Lose(FileDetails.FileName)
 
-        If Len(strFileName) > 30 Then
-            strFileName = Mid(strFileName, 1, 30) & "..."
+        If Len(strFileName) > PT_MAX_FILE_DISP_LEN Then
+            strFileName = Mid(strFileName, 1, PT_MAX_FILE_DISP_LEN) & "..."
         End If
 
         lblFileName.Text = strFileName

@@ -71,7 +71,7 @@ Friend Class frmEditFavorites
 		
 		Dim TempFav As FavoriteItemData
 		
-		If i >= 30 Then
+		If i >= FAVORITES_MAX Then
 			Exit Sub
         End If
 		

@@ -39,9 +39,9 @@ Friend Class frmLoadOptions
     End Function
     
     Private Sub cmdCancel_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmdCancel.Click
-        ' -1 tells the caller the dialog was cancelled. The caller reads giAnswer, since no
+        ' DoNotLoad tells the caller the dialog was cancelled. The caller reads giAnswer, since no
         ' DialogResult is set on OK.
-        giAnswer = -1
+        giAnswer = LoadDetails.LoadSelection.DoNotLoad
         Me.Close()
     End Sub
 
@@ -51,7 +51,7 @@ Friend Class frmLoadOptions
         ' stays open for a fix.
         AllSettings.iLastLoadOpt = giAnswer
         Dim bValid As Boolean
-        If giAnswer = 3 Then
+        If giAnswer = LoadDetails.LoadSelection.CustomAmt Then
             If Not VB.IsNumeric(txtCustomAmt.Text) Then
                 ' bValid set here means the entry is rejected and the dialog stays open.
                 bValid = True
@@ -206,10 +206,10 @@ Friend Class frmLoadOptions
     End Sub
 
     Private Sub txtCustomAmt_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtCustomAmt.TextChanged
-        ' Typing an amount selects Custom. It also sets giAnswer to 3, the same value cmdOK_Click
-        ' tests for the custom case.
+        ' Typing an amount selects Custom. It also sets giAnswer to CustomAmt, the same value
+        ' cmdOK_Click tests for the custom case.
         optLoadOption(LoadDetails.LoadSelection.CustomAmt).Checked = True
-        giAnswer = 3
+        giAnswer = LoadDetails.LoadSelection.CustomAmt
     End Sub
 
     Private Sub optLoadOption4_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles optLoadOpt4File.CheckedChanged, optLoadOption4File.CheckedChanged

@@ -366,10 +366,10 @@ bummer:
 
     Public Sub mnuAddToFavorites_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAddToFavorites.Click
 
-        ' 30 is the number of favorite menu items in the designer. Raising it needs more
+        ' FAVORITES_MAX is the number of favorite menu items in the designer. Raising it needs more
         ' _mnuFavoriteItem_ items and more Handles entries.
-        If AllSettings.iFavoriteCount >= 30 Then
-            If MsgBox("Sorry, no more than " & 30 & " items can be added to the Favorites menu.  Please select ""Edit Favorites"" from the Favorites menu and delete some of your current items first.", MsgBoxStyle.OkOnly, "Too many favorites...") Then
+        If AllSettings.iFavoriteCount >= FAVORITES_MAX Then
+            If MsgBox("Sorry, no more than " & FAVORITES_MAX & " items can be added to the Favorites menu.  Please select ""Edit Favorites"" from the Favorites menu and delete some of your current items first.", MsgBoxStyle.OkOnly, "Too many favorites...") Then
                 ' Handled....
             End If
         Else
@@ -619,7 +619,7 @@ bummer:
         Dim iStart, iLen As Short
 
         iLen = Len(strFileName)
-        If iLen > 35 Then
+        If iLen > PT_MAX_MNU_LEN Then
             iStart = iLen - 31
             iLen = 32
             RecentFiles_TrimName = Mid(strFileName, 1, 3) & "..." & Mid(strFileName, iStart, iLen)
@@ -647,7 +647,7 @@ bummer:
 
         ' Only the first 9 entries that are not "-" get the access keys &1 to &9. A "-" entry
         ' takes no number.
-        For x = 1 To 30
+        For x = 1 To FAVORITES_MAX
             With Favorites(x)
                 If x <= AllSettings.iFavoriteCount Then
                     If iCounter < 10 And Not .strDisplayAs = "-" Then

@@ -147,11 +147,11 @@ Friend Class frmToolsOptions
         ' Files tab
         ' --------------
         If _optIDOpt_0.Checked Then
-            AllSettings.txtStatementIDOpt = 0
+            AllSettings.txtStatementIDOpt = OPT_AUTO_DETERMINE
         ElseIf _optIDOpt_1.Checked Then
-            AllSettings.txtStatementIDOpt = 1
+            AllSettings.txtStatementIDOpt = OPT_CUSTOM
         ElseIf _optIDOpt_2.Checked Then
-            AllSettings.txtStatementIDOpt = 2
+            AllSettings.txtStatementIDOpt = OPT_LINE_NUMBER
         End If
 
         If _optTraceDirOption_0.Checked Then
@@ -161,9 +161,9 @@ Friend Class frmToolsOptions
         End If
 
         If _optDurationOption_0.Checked Then
-            AllSettings.txtDurationOpt = 0
+            AllSettings.txtDurationOpt = OPT_AUTO_DETERMINE
         ElseIf _optDurationOption_1.Checked Then
-            AllSettings.txtDurationOpt = 1
+            AllSettings.txtDurationOpt = OPT_CUSTOM
         End If
 
         ' SQL Reports tab
@@ -311,17 +311,17 @@ Friend Class frmToolsOptions
 
         ' A stored value outside 0 to 2 leaves no ID option selected.
         Select Case AllSettings.txtStatementIDOpt
-            Case 0
+            Case OPT_AUTO_DETERMINE
                 _optIDOpt_0.Checked = True
-            Case 1
+            Case OPT_CUSTOM
                 _optIDOpt_1.Checked = True
-            Case 2
+            Case OPT_LINE_NUMBER
                 _optIDOpt_2.Checked = True
         End Select
 
         ' Checking a duration option fires its CheckedChanged handlers, which enable or disable
         ' the column boxes.
-        If AllSettings.txtDurationOpt = 1 Then
+        If AllSettings.txtDurationOpt = OPT_CUSTOM Then
             _optDurationOption_1.Checked = True
         Else
             _optDurationOption_0.Checked = True

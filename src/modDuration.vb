@@ -14,13 +14,13 @@ Public Class TraceStatementID
     Public Sub New(ByVal FileNum As Integer)
         ' Any option other than 0, 1 or 2 leaves iStart and iLen at 0.
         Select Case CShort(AllSettings.txtStatementIDOpt)
-            Case 1 'specified pos
+            Case OPT_CUSTOM 'specified pos
                 iStart = AllSettings.iStatementIDStart
                 iLen = AllSettings.iStatementIDLen
-            Case 2  'No column is used
+            Case OPT_LINE_NUMBER  'No column is used
                 iStart = -1
                 iLen = -1
-            Case 0
+            Case OPT_AUTO_DETERMINE
                 AutoDeterminePos(FileNum)
         End Select
     End Sub
@@ -174,11 +174,11 @@ Public Class TraceDuration
 
     Public Sub New()
         Select Case CShort(AllSettings.txtDurationOpt)
-            Case 1
+            Case OPT_CUSTOM
                 'Parser will be looking for a specific duration.  Put the needed data here.
                 StartPos = AllSettings.iDurationStart
                 Len = AllSettings.iDurationLen
-            Case 0
+            Case OPT_AUTO_DETERMINE
                 'Parser defaults to searching for a column titled "DUR=".  This function will find the duration for us.
         End Select
     End Sub
@@ -191,7 +191,7 @@ Public Class TraceDuration
         strLine2 = ""
 
 
-        If CShort(AllSettings.txtDurationOpt) = 0 Then
+        If CShort(AllSettings.txtDurationOpt) = OPT_AUTO_DETERMINE Then
             StartPos = InStr(1, UCase(strLine), "DUR=", CompareMethod.Text)
             If StartPos > 0 Then
                 StartPos = StartPos + 4
