@@ -170,7 +170,7 @@ bummer:
     Private Sub frmMain_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         ' Modifier bits sit above the key code: Shift &H10000, Control &H20000 and Alt &H40000
-        ' divide down to 1, 2 and 4. Ctrl+R therefore gives KeyCode 82 with Shift = 2, while
+        ' divide down to 1, 2 and 4. Ctrl+R therefore gives KeyCode R with Shift = 2, while
         ' Ctrl+Shift+R gives 3 and is ignored.
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim iAnswer As Short
@@ -206,7 +206,7 @@ bummer:
         End If
 
         ' Reset to Defaults
-        If KeyCode = 82 And Shift = 2 Then   ' <-- Ctrl+R
+        If KeyCode = System.Windows.Forms.Keys.R And Shift = 2 Then   ' <-- Ctrl+R
             ' End below stops the process at once, so nothing after this line runs.
             iAnswer = MsgBox("Reset registry?", MsgBoxStyle.YesNo, "Clear GartaFen Registry")
             If iAnswer = vbYes Then
@@ -220,7 +220,7 @@ bummer:
 
     Private Sub frmMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim tmpFileName As String
-        Dim strEnvTempDir As String = ""
+        Dim strCommandLineFile As String = ""
 
         ' ---------------------------------------------------------------------------------
         '                                   GRAB COMMAND LINE AND SAVED FILE NAME
@@ -319,7 +319,7 @@ bummer:
                 End If
 
                 ' Set last used path - Also formats the SQL text in the grid
-                strEnvTempDir = AllSettings.strTraceFilename
+                strCommandLineFile = AllSettings.strTraceFilename
                 CurrentFile.LoadTraceFile(TraceFile.LoadAction.LoadNew)
 
             End If
@@ -331,7 +331,7 @@ bummer:
             AllSettings.strTraceFilename = ""
             Me.Text = TraceLicense.sCaptionPrefix
         Else
-            AllSettings.strTraceFilename = strEnvTempDir
+            AllSettings.strTraceFilename = strCommandLineFile
             AllSettings.strLastOpenDir = TraceParser.FilePath_Get(AllSettings.strTraceFilename)
             Me.Text = TraceLicense.sCaptionPrefix & ": " & TraceParser.FilePath_Lose(AllSettings.strTraceFilename)
         End If
@@ -495,7 +495,7 @@ bummer:
         Dim strNewFileName As String = ""
         Dim frmTempForm As FileDialog
         Dim bSuccess As Boolean
-        Dim iNumLines As Integer
+        Dim iSavedKB As Integer
 
 
         frmTempForm = New FileDialog(FileDialog.Action.SaveTraceFile, "Save a copy of this trace file as...")
@@ -508,10 +508,10 @@ bummer:
                 ' A begin position of 1 means the whole file was loaded, since Seek positions
                 ' start at 1. Otherwise only the loaded tail was copied.
                 If Not AllSettings.lFileBegin = 1 Then
-                    ' Gives kilobytes, not lines. For example, lFileBegin 1048577 and lFileEnd
-                    ' 3145729 give 2097152 / 1024 = 2048, shown as "2048K".
-                    iNumLines = (AllSettings.lFileEnd - AllSettings.lFileBegin) / 1024
-                    MsgBox("Saved the last " & iNumLines & "K of " & AllSettings.strTraceFilename & " as " & strNewFileName & ".")
+                    ' For example, lFileBegin 1048577 and lFileEnd 3145729 give 2097152 / 1024 =
+                    ' 2048, shown as "2048K".
+                    iSavedKB = (AllSettings.lFileEnd - AllSettings.lFileBegin) / 1024
+                    MsgBox("Saved the last " & iSavedKB & "K of " & AllSettings.strTraceFilename & " as " & strNewFileName & ".")
                 Else
                     MsgBox("A copy of your active trace file has been saved as " & strNewFileName & ".")
                 End If
@@ -894,12 +894,7 @@ traperror:
         Dim y As Integer
         Dim iVScrollBarWidth As Integer
         Dim iWidthLeft As Integer
-        Dim bOnTwo As Boolean = True
-        Dim iMenuHeight As Integer = 0
-
-        If bOnTwo Then
-            iMenuHeight = 20
-        End If
+        Dim iMenuHeight As Integer = 20
 
         ' Give factor for status line at the bottom
 
@@ -955,14 +950,10 @@ traperror:
     Public Sub ViewAdvancedBasic(Optional ByVal bFlipSetting As Boolean = True)
         ' Switch between Advanced and Basic options for SQL View
         ' First, set the new view option if asked to do so.
-        Dim bFlipFlopArg As Boolean
-
-
-        bFlipFlopArg = True
         If bFlipSetting Then
-            ' Xor with True flips the stored view, which is saved at once. Passing False only
-            ' applies the stored view.
-            My.Settings.AdvancedView = My.Settings.AdvancedView Xor bFlipFlopArg
+            ' The stored view is flipped and saved at once. Passing False only applies the stored
+            ' view.
+            My.Settings.AdvancedView = Not My.Settings.AdvancedView
             My.Settings.Save()
         End If
 
@@ -1180,10 +1171,10 @@ traperror:
             ' Mono leaves FirstDisplayedCell Nothing until it is set.
             If IsNothing(clickedCell) Then clickedCell = dgTraceGrid.CurrentCell
         End If
-        ' Cell 5 of the row is taken as the table name, without its trailing "+". With no
+        ' The row's Table cell is taken as the table name, without its trailing "+". With no
         ' right-clicked, displayed or current cell there is no table to hide.
         If Not IsNothing(clickedCell) Then
-            With clickedCell.OwningRow.Cells(5).Value
+            With clickedCell.OwningRow.Cells(TraceGridMain.Cols.Table).Value
                 Tno = .TrimEnd("+")
 
             End With
