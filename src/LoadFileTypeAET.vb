@@ -45,14 +45,12 @@ Public Class LoadFileTypeAET
 
         Dim stmt As New TraceLine()
         Dim bGotDateFirst As Boolean
-        ' bWasDML is set when the current statement began with %Select
-        Dim bWasDML As Boolean
+        Dim bWasSelect As Boolean
         Dim dTime As Date
-        ' bWasUpdateLine is set once the "/" line ending the statement text was read
-        Dim bWasUpdateLine As Boolean
+        ' Set once the "/" line ending the statement text was read
+        Dim bTextEnded As Boolean
         Dim strLine As String
-        ' strProgramStep holds the line read before the current one
-        Dim strProgramStep As String = ""
+        Dim strPreviousLine As String = ""
         Dim strRowsUpdated As String
         Dim strSQL As String = ""
         Dim bDataFollows As Boolean = False
@@ -60,8 +58,8 @@ Public Class LoadFileTypeAET
         strRowsUpdated = "-- Row(s) affected:"
         bGotDateFirst = True
         strLine = GetNextLine()
-        Dim iStartSQL As Integer
-        Dim iEndSQL As Integer
+        Dim iStepStart As Integer
+        Dim iStepEnd As Integer
 
 
         Do While bContinueLoad
@@ -81,7 +79,7 @@ Public Class LoadFileTypeAET
 
                 ' A %Select statement whose text has ended is stored now, unless this line gives its
                 ' rows affected, which stores it below.
-                If bWasDML And bWasUpdateLine And Not strLine.StartsWith(strRowsUpdated) Then
+                If bWasSelect And bTextEnded And Not strLine.StartsWith(strRowsUpdated) Then
 
                     bDataFollows = False
 
@@ -108,11 +106,11 @@ Public Class LoadFileTypeAET
                     CurrentFileData.AddTraceLine(stmt)
                     bGotDateFirst = False
 
-                ElseIf bWasUpdateLine Then
+                ElseIf bTextEnded Then
                     ' After the statement text, lines give parameter values in the form
                     ' "name) value"; lines starting with "-- Bind " or without a ")" are skipped.
 
-                    If Not strLine.StartsWith("-- Bind ") And Not bWasDML And strLine.IndexOf(")") > 0 Then
+                    If Not strLine.StartsWith("-- Bind ") And Not bWasSelect And strLine.IndexOf(")") > 0 Then
 
                         ' "-- 1) ABC" gives the name "1" and the value "ABC", and the first ":1"
                         ' becomes 'ABC'.
@@ -142,7 +140,7 @@ Public Class LoadFileTypeAET
                 Else
 
                     If strLine.Equals("/") Then
-                        bWasUpdateLine = True
+                        bTextEnded = True
                     Else
                         strSQL = strSQL & " " & strLine
                     End If
@@ -161,24 +159,24 @@ Public Class LoadFileTypeAET
                 stmt = New TraceLine
                 stmt.FileLineNum = gLineNumber
 
-                If strProgramStep <> "" Then
+                If strPreviousLine <> "" Then
 
                     ' The step name is the text between the first "(" and ")" of the previous
                     ' line, and that line's time becomes the start time if it has one.
-                    iStartSQL = strProgramStep.IndexOf("(") + 1
-                    iEndSQL = strProgramStep.IndexOf(")")
+                    iStepStart = strPreviousLine.IndexOf("(") + 1
+                    iStepEnd = strPreviousLine.IndexOf(")")
 
-                    If iEndSQL > iStartSQL And iEndSQL > 0 Then
-                        stmt.StepName = strProgramStep.Substring(iStartSQL, iEndSQL - iStartSQL)
+                    If iStepEnd > iStepStart And iStepEnd > 0 Then
+                        stmt.StepName = strPreviousLine.Substring(iStepStart, iStepEnd - iStepStart)
                     End If
 
-                    TimeFromAETString(strProgramStep, stmt.dStartTime)
+                    TimeFromAETString(strPreviousLine, stmt.dStartTime)
 
                 End If
                 If strLine.StartsWith("%Select") Then
                     ' Skip to the first line with a ")" and keep the text after it.
 
-                    bWasDML = True
+                    bWasSelect = True
                     ' Lines are skipped until one has ")" after its first character.
                     While strLine.IndexOf(")") <= 0
                         strLine = GetNextLine()
@@ -186,11 +184,11 @@ Public Class LoadFileTypeAET
                     strSQL = strLine.Substring(strLine.IndexOf(")") + 1)
                 Else
 
-                    bWasDML = False
+                    bWasSelect = False
                     strSQL = strLine
                 End If
                 bDataFollows = True
-                bWasUpdateLine = False
+                bTextEnded = False
 
             End If
 
@@ -204,7 +202,7 @@ Public Class LoadFileTypeAET
                 bContinueLoad = False
             Else
                 ' The previous line is kept for the next statement's step name and start time.
-                strProgramStep = strLine
+                strPreviousLine = strLine
                 strLine = GetNextLine()
             End If
         Loop

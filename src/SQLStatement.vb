@@ -97,7 +97,7 @@ Public Class SQLStatement
         ' This Routine expects a variable filled with either the entire line or appended lines.
         ' The variable should have Actionname stripped out already (and everything else UP OF FROM)
 
-        On Error GoTo L4
+        On Error GoTo ErrorHandler
 
         Dim bSearch As Boolean
         Dim sCurrent As String
@@ -181,7 +181,7 @@ Public Class SQLStatement
 
         Exit Function
 
-L4:
+ErrorHandler:
         GetSELECTTableName = "ERROR!"
 
     End Function

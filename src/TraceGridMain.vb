@@ -293,7 +293,7 @@ Public Class TraceGridMain
         'Returns a boolean value based on whether the line should be displayed, using the currently loaded filters
         Dim bDisplay As Boolean = False
         Dim strLineText As String
-        Dim gmHasResults As Match
+        Dim filterMatch As Match
 
         'First, determine if the SQL Statement is even of an applicable type
         If Mid(CurLine.TableName, 3, 1) = "_" Then
@@ -333,10 +333,10 @@ Public Class TraceGridMain
             If (frmMain.chkRegEx.CheckState <> CheckState.Unchecked) Then
                 'Regular expressions; a pattern that is not valid matches no line
                 Try
-                    Dim digitRegEx As New System.Text.RegularExpressions.Regex(AllSettings.FilterText)
-                    gmHasResults = digitRegEx.Match(strLineText)
+                    Dim filterRegEx As New System.Text.RegularExpressions.Regex(AllSettings.FilterText)
+                    filterMatch = filterRegEx.Match(strLineText)
 
-                    If gmHasResults.Success Then
+                    If filterMatch.Success Then
                         bDisplay = True
                     Else
                         bDisplay = False

@@ -39,7 +39,7 @@ Public Class TraceStatementID
         Dim iLine As Integer
         Dim iRow As Integer
         Dim iPos As Integer
-        Dim iIgnoredRows As Integer
+        Dim iMatchedRows As Integer
         Dim iFilePos As Long
         Dim sLine(3) As String
         Dim sTemp As String
@@ -49,31 +49,31 @@ Public Class TraceStatementID
         '1. Read first few lines
         iLine = 4 + Settings.ErrorLines       'Amount of lines to read
         iRow = 0
-        iIgnoredRows = 0
+        iMatchedRows = 0
         ' sLine holds four lines, so sampling stops after four matching lines, after 4 +
         ' ErrorLines lines read, or at end of file.
-        Do Until iRow >= iLine Or iIgnoredRows >= 4 Or EOF(iFileNum)
+        Do Until iRow >= iLine Or iMatchedRows >= 4 Or EOF(iFileNum)
             sTemp = LineInput(iFileNum)
             iRow = iRow + 1
             ' InStr gives 0 for a missing marker, so a positive sum means at least one marker is
             ' present, in any letter case.
             iPos = InStr(1, sTemp, "Dur=", CompareMethod.Text) + InStr(1, sTemp, "Stmt=", CompareMethod.Text) + InStr(1, sTemp, "RC=", CompareMethod.Text)
             If iPos > 0 Then
-                sLine(iIgnoredRows) = sTemp
-                iIgnoredRows = iIgnoredRows + 1
+                sLine(iMatchedRows) = sTemp
+                iMatchedRows = iMatchedRows + 1
             End If
         Loop
         Seek(iFileNum, iFilePos)
 
         ' With no match no column is used. With fewer than the four matches that the sequence
         ' search compares, the first word of the last matching line is taken as the ID.
-        If iIgnoredRows = 0 Then
+        If iMatchedRows = 0 Then
             iStart = -1
             iLen = -1
-        ElseIf iIgnoredRows < 4 Then
+        ElseIf iMatchedRows < 4 Then
             'Something went wrong...  Take a risk.
             iStart = 1
-            iLen = TraceParser.WordStart(sLine(iIgnoredRows - 1), 2, 1, 1) - 1
+            iLen = TraceParser.WordStart(sLine(iMatchedRows - 1), 2, 1, 1) - 1
         Else
             FindSequenceString(sLine, iStart, iLen)
             If iStart = -1 Then
@@ -184,11 +184,11 @@ Public Class TraceDuration
     End Sub
 
     Public Function GetDuration(ByRef strLine As String) As Double
-        Dim strLine2 As String  'Used to store the value of the duration as a string.
+        Dim strDuration As String  'Used to store the value of the duration as a string.
         Dim dResult As Double   'Used to store the value of the duration as a double.
 
         dResult = 0
-        strLine2 = ""
+        strDuration = ""
 
 
         If CShort(AllSettings.txtDurationOpt) = OPT_AUTO_DETERMINE Then
@@ -198,19 +198,19 @@ Public Class TraceDuration
                 Dim sLine As String = Mid(strLine, StartPos)
                 ' IndexOf is zero-based, so it equals the count of characters before the space and
                 ' works as the Mid length. "12.5 X" gives 4, so the result is "12.5".
-                Dim SecondSpa As Integer = sLine.IndexOf(" ")
-                If SecondSpa < 0 Then
-                    strLine2 = sLine
+                Dim iSpacePos As Integer = sLine.IndexOf(" ")
+                If iSpacePos < 0 Then
+                    strDuration = sLine
                 Else
-                    strLine2 = Mid(sLine, 1, SecondSpa)
+                    strDuration = Mid(sLine, 1, iSpacePos)
                 End If
             End If
         Else
-            strLine2 = Trim(UCase(Mid(strLine, StartPos, Len)))
+            strDuration = Trim(UCase(Mid(strLine, StartPos, Len)))
         End If
 
         ' Empty or non-numeric text yields 0, the same as a zero duration.
-        If IsNumeric(strLine2) Then dResult = strLine2
+        If IsNumeric(strDuration) Then dResult = strDuration
         GetDuration = dResult
     End Function
 
