@@ -260,7 +260,7 @@ Public Class LoadFileTypeTraceSQL
         Dim dVal As Double
         Dim iEndOfBindName As Integer
         Dim iLen As Integer
-        Dim iPosn As Int32
+        Dim iTypeNum As Int32
         Dim iStartOfBindValue As Int16
         Dim strBindName As String
         Dim strBindValue As String
@@ -369,14 +369,14 @@ Public Class LoadFileTypeTraceSQL
                 iLen = InStr(Mid$(strTemp, iStartOfBindValue), " ", CompareMethod.Text)
                 strDataType = Mid$(strTemp, iStartOfBindValue, iLen - 1)
 
-                If iLen >= 2 And iLen > 1 Then
+                If iLen >= 2 Then
                     If IsNumeric(strDataType) Then
-                        iPosn = CInt(Mid$(strTemp, iStartOfBindValue, iLen - 1))
+                        iTypeNum = CInt(strDataType)
                     Else
-                        iPosn = 0
+                        iTypeNum = 0
                     End If
 
-                    Select Case iPosn
+                    Select Case iTypeNum
 
                         Case 6, 8, 19    'numeric
                             bIsNonNumeric = False
@@ -464,7 +464,7 @@ ReadNextBind_Empty:
     ''' </summary>
     Private Function GetCobolIdentifier(ByRef strText As String) As String
 
-        Dim iPos As Object
+        Dim iPos As Integer
         Dim iPos2 As Int16
         Dim strCobolText As String = "NONE"
 
@@ -594,30 +594,30 @@ ReadNextBind_Empty:
 
         iCursorID = InStr(1, strStart, "Cur#", CompareMethod.Text)
 
-        Dim ID_Start_Pos2 As Integer = InStr(1, strStart, "Cur #", CompareMethod.Text)
-        Dim ID_Start_Pos3 As Integer = InStr(1, strStart, "#", CompareMethod.Text)
+        Dim CurSpacePosition As Integer = InStr(1, strStart, "Cur #", CompareMethod.Text)
+        Dim HashPosition As Integer = InStr(1, strStart, "#", CompareMethod.Text)
 
         ID_Start_Value = 0
 
         If iCursorID > 0 Then
             ID_Start_Value = iCursorID + 4
-        ElseIf ID_Start_Pos2 > 0 Then
-            ID_Start_Value = ID_Start_Pos2 + 5
+        ElseIf CurSpacePosition > 0 Then
+            ID_Start_Value = CurSpacePosition + 5
         End If
 
         ' If regular "Cur#" and "Cur #" was not found,
-        If iCursorID = 0 And ID_Start_Pos2 = 0 And ID_Start_Pos3 > 0 Then
+        If iCursorID = 0 And CurSpacePosition = 0 And HashPosition > 0 Then
             ' and "#" was found, check that it comes before "STMT" or "BIND"
-            Dim SQL_LinePos As Integer = InStr(1, strStart, "STMT", CompareMethod.Text)
+            Dim StmtPosition As Integer = InStr(1, strStart, "STMT", CompareMethod.Text)
             BindPosition = InStr(1, strStart, "BIND", CompareMethod.Text)
-            If SQL_LinePos > 0 Then
-                If ID_Start_Pos3 < SQL_LinePos Then
-                    ID_Start_Value = ID_Start_Pos3 + 1
+            If StmtPosition > 0 Then
+                If HashPosition < StmtPosition Then
+                    ID_Start_Value = HashPosition + 1
                 End If
             End If
             If BindPosition > 0 Then
-                If ID_Start_Pos3 < BindPosition Then
-                    ID_Start_Value = ID_Start_Pos3 + 1
+                If HashPosition < BindPosition Then
+                    ID_Start_Value = HashPosition + 1
                 End If
             End If
         End If
@@ -650,8 +650,8 @@ ReadNextBind_Empty:
     Private Function FindOrCreateCursorIndex(ByRef lInboundCursorNum As Integer) As Short
 
         Dim bFound, bAtEnd As Boolean
-        Dim iTop As Object
-        Dim iNextCursor As Object
+        Dim iTop As Integer
+        Dim iNextCursor As Integer
 
         If lInboundCursorNum = lLastCursorNum Then
             FindOrCreateCursorIndex = iLastCursorIndex
@@ -702,7 +702,7 @@ ReadNextBind_Empty:
 
             ' Prepare our data to be returned
             SQLCursorData(iNextCursor).lCursorNum = lInboundCursorNum
-            FindOrCreateCursorIndex = CType(iNextCursor, Short)
+            FindOrCreateCursorIndex = iNextCursor
 
         End If
 
