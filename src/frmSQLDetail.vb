@@ -76,8 +76,6 @@ Partial Friend Class frmSQLDetail
     End Sub
 
     Private Sub frmSQLDetail_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
-        Dim KeyCode As Short = e.KeyCode
-        Dim Shift As Short = e.KeyData \ &H10000
     End Sub
 
     Private Sub frmSQLDetail_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -179,12 +177,11 @@ Partial Friend Class frmSQLDetail
 
         Dim iCurrChar As Short
         Dim iStartOfCurrWord As Short
-        Dim iEndOfPreviousWord As Short
+        Dim iValueRow As Short
         Dim bInQuotes As Boolean
         Dim iNumberOfOpenParens As Short
         Dim bInLoop As Boolean
         Dim sCurrWord As String
-        Dim iLenText As Short
         Dim strReturnWord As String
         Dim strInTextHolder As String
         Dim iLocation As Short
@@ -259,7 +256,7 @@ Partial Friend Class frmSQLDetail
 
             If sCurrWord = "," Then
                 If Not bInQuotes And iNumberOfOpenParens = 0 Then
-                    sCurrWord = UCase(Trim(Mid(strInTextHolder, iStartOfCurrWord, CShort(iCurrChar - iStartOfCurrWord))))
+                    sCurrWord = UCase(Trim(Mid(strInTextHolder, iStartOfCurrWord, iCurrChar - iStartOfCurrWord)))
                     grdInsertGrid.Add(sCurrWord, "")
                     iStartOfCurrWord = iCurrChar + 1
                 End If
@@ -269,7 +266,7 @@ Partial Friend Class frmSQLDetail
             ' This requires an opening paren to have been seen, so a ")" before any "(" does not
             ' end the scan.
             If iNumberOfOpenParens < 0 And iStartOfCurrWord > 0 Then
-                sCurrWord = UCase(Trim(Mid(strInTextHolder, iStartOfCurrWord, CShort(iCurrChar - iStartOfCurrWord))))
+                sCurrWord = UCase(Trim(Mid(strInTextHolder, iStartOfCurrWord, iCurrChar - iStartOfCurrWord)))
                 grdInsertGrid.Add(sCurrWord, "")
                 bInLoop = False
             End If
@@ -292,7 +289,7 @@ Partial Friend Class frmSQLDetail
         bInQuotes = False
         iNumberOfOpenParens = -1
         bInLoop = True
-        iEndOfPreviousWord = 0
+        iValueRow = 0
 
         Do While bInLoop
 
@@ -330,20 +327,20 @@ Partial Friend Class frmSQLDetail
 
             If sCurrWord = "," Then
                 If Not bInQuotes And iNumberOfOpenParens = 0 Then
-                    sCurrWord = Trim(Mid(strInTextHolder, iStartOfCurrWord, CShort(iCurrChar - iStartOfCurrWord)))
+                    sCurrWord = Trim(Mid(strInTextHolder, iStartOfCurrWord, iCurrChar - iStartOfCurrWord))
                     ' Values are paired with columns by position, counting from 0 in the order the
                     ' names were added.
-                    grdInsertGrid.SetValue(iEndOfPreviousWord, sCurrWord)
-                    iEndOfPreviousWord = iEndOfPreviousWord + 1
+                    grdInsertGrid.SetValue(iValueRow, sCurrWord)
+                    iValueRow = iValueRow + 1
                     iStartOfCurrWord = iCurrChar + 1
                 End If
             End If
 
 
             If iNumberOfOpenParens < 0 Then
-                sCurrWord = Trim(Mid(strInTextHolder, iStartOfCurrWord, CShort(iCurrChar - iStartOfCurrWord)))
-                grdInsertGrid.SetValue(iEndOfPreviousWord, sCurrWord)
-                iEndOfPreviousWord = iEndOfPreviousWord + 1
+                sCurrWord = Trim(Mid(strInTextHolder, iStartOfCurrWord, iCurrChar - iStartOfCurrWord))
+                grdInsertGrid.SetValue(iValueRow, sCurrWord)
+                iValueRow = iValueRow + 1
                 bInLoop = False
             End If
 
@@ -547,8 +544,8 @@ ErrorHandler:
 
     Private Sub frmSQLDetail_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
 
-        Const MINIMUM_HEIGHT As Short = 143
-        Const MINIMUM_WIDTH As Short = 33
+        Const HEIGHT_MARGIN As Short = 143
+        Const WIDTH_MARGIN As Short = 33
         Dim iExpectedHeight As Short
         Dim iExpectedWidth As Short
 
@@ -568,8 +565,8 @@ ErrorHandler:
 
             ' The text box fills the form less fixed margins. A form of 400 by 500 gives a 367 by
             ' 357 box.
-            txtSQLStatement.Height = Me.Height - MINIMUM_HEIGHT
-            txtSQLStatement.Width = Me.Width - MINIMUM_WIDTH
+            txtSQLStatement.Height = Me.Height - HEIGHT_MARGIN
+            txtSQLStatement.Width = Me.Width - WIDTH_MARGIN
 
         End If
 
