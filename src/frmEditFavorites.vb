@@ -32,8 +32,6 @@ Friend Class frmEditFavorites
 	End Sub
 	
 	Private Sub cmdDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDown.Click
-		Const lbFalse As Short = 0
-		
 		Dim i As Short
 		Dim blSelected() As Boolean
 		' One extra slot, so blSelected(Count) exists and stays False for the loop below.
@@ -50,7 +48,7 @@ Friend Class frmEditFavorites
         End If
 		
         ' Bottom-up, so an entry just moved down is not reached and moved again.
-        For i = lstFavorites.Items.Count To lbFalse Step -1
+        For i = lstFavorites.Items.Count To 0 Step -1
             If blSelected(i) Then
                 MoveFavorite_Down(CShort(i + 1))
             End If

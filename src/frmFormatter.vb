@@ -22,7 +22,7 @@ Public Class frmFormatter
 
     Private Sub frmFormatter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sCheckClipboard As String
-        Dim sCheckClipboard2 As String
+        Dim sCheckClipboardUpper As String
 
         txtSQLText.Text = ""
 
@@ -32,11 +32,11 @@ Public Class frmFormatter
         PadTextWidth = Me.Width - txtSQLText.Width
 
         sCheckClipboard = My.Computer.Clipboard.GetText
-        sCheckClipboard2 = sCheckClipboard.ToUpper
+        sCheckClipboardUpper = sCheckClipboard.ToUpper
         ' The match ignores case but needs a trailing space, so leading blanks or a newline after
         ' the keyword skip auto-format. The original casing is kept.
-        If sCheckClipboard2.StartsWith("SELECT ") Or sCheckClipboard2.StartsWith("UPDATE ") _
-        Or sCheckClipboard2.StartsWith("DELETE ") Or sCheckClipboard2.StartsWith("INSERT ") Then
+        If sCheckClipboardUpper.StartsWith("SELECT ") Or sCheckClipboardUpper.StartsWith("UPDATE ") _
+        Or sCheckClipboardUpper.StartsWith("DELETE ") Or sCheckClipboardUpper.StartsWith("INSERT ") Then
             txtSQLText.Text = sCheckClipboard
             btnFormat_Click(sender, e)
         End If
