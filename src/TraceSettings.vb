@@ -27,7 +27,6 @@ Public Class TraceSettings
         Call GetSettings()
     End Sub
     Public Sub GetSettings()
-        Dim i As Short
         Dim s As String
         Dim sDefaults(,) As String
         Dim iNumDefaults As Integer

@@ -96,7 +96,6 @@ Friend Class frmEditFavorites
 	End Sub
 	
 	Private Sub cmdRename_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRename.Click
-		Dim i As Short
 		Dim iCount As Short
 		
 		For iCount = 0 To lstFavorites.Items.Count - 1
