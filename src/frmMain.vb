@@ -659,7 +659,7 @@ bummer:
 
                     End If
 
-                    mnuFavoriteItem(x).Enabled = True
+                    mnuFavoriteItem(x).Enabled = .strDisplayAs <> "-"
                     mnuFavoriteItem(x).Visible = True
 
                     ' Save to registry.  Don't bother checking for any

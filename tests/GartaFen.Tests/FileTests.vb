@@ -142,6 +142,9 @@ Public Class FileTests
                 Assert.False(Main.mnuFavoriteItem(3).Available)
 
                 OpenTrace("online.tracesql")
+                ' The separator opens nothing.
+                Main.mnuFavoriteItem(2).PerformClick()
+                Assert.EndsWith(DataFile("online.tracesql"), Main.Text)
                 Answer(Of frmLoadOptions)(Sub(f) f.cmdOK.PerformClick(), Sub() Main.mnuFavoriteItem(1).PerformClick())
                 Assert.EndsWith(DataFile("sample.aet"), Main.Text)
 
