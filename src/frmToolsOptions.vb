@@ -81,6 +81,8 @@ Friend Class frmToolsOptions
         ' The error tolerance is read back through CShort, and a value it refuses resets every
         ' setting.
         If bProceed Then bProceed = Validate_PosNumeric(txtErrorLines, 4)
+        If bProceed Then bProceed = Validate_PosNumeric(txtLargeFileSize, 1)
+        If bProceed Then bProceed = Validate_PosNumeric(txtReadEndAmt, 1)
 
         If bProceed Then
             If chkPrefixReport.Checked And Trim$(txtPrefixRepChar.Text) = "" Then

@@ -29,14 +29,23 @@ Public Class ToolTests
                                                f.txtErrorLines.Text = "50000"
                                                texts.AddRange(Messages(Sub() f.cmdApply.PerformClick()))
                                                f.txtErrorLines.Text = "100"
+                                               ' Each load reads both sizes as numbers.
+                                               f.txtLargeFileSize.Text = "3x00"
+                                               f.txtReadEndAmt.Text = "1x0"
+                                               texts.AddRange(Messages(Sub() f.cmdApply.PerformClick()))
+                                               f.txtLargeFileSize.Text = "3000"
+                                               texts.AddRange(Messages(Sub() f.cmdApply.PerformClick()))
+                                               shown.Add(CStr(f.tbsOptions.SelectedIndex))
+                                               f.txtReadEndAmt.Text = "100"
                                                f.cmdApply.PerformClick()
                                                f.txtErrorLines.Text = "200"
                                                f.cmdCancel.PerformClick()
                                            End Sub, Sub() Main.mnuToolsOptions_Click(Nothing, Nothing))
-                Assert.Equal({"5000", "*.trc; *.tracesql; *.AET", "Notepad.exe", "True", "False", "False"}, shown)
+                Assert.Equal({"5000", "*.trc; *.tracesql; *.AET", "Notepad.exe", "True", "False", "False", "1"}, shown)
                 Assert.Equal({"Please enter only numbers for this field.", "Enter a number greater than 0.",
                               "Comment using what character?  Please specify in the box below the option.",
-                              "Enter a number no greater than 32767."}, texts)
+                              "Enter a number no greater than 32767.", "Please enter only numbers for this field.",
+                              "Please enter only numbers for this field."}, texts)
                 Settings.GetSettings()
                 Assert.Equal({"100", "#", "1", "0", "0"}, {AllSettings.txtErrorLines, AllSettings.txtPrefixRepChar, AllSettings.txtPrefixReport, CStr(AllSettings.iInsComment), CStr(AllSettings.iStatementIDStart)})
             End Sub)
